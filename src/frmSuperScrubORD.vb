@@ -10,6 +10,8 @@ Public Class frmSuperScrubORD
     ''' during this run.
     ''' </summary>
     Private WithEvents Reg As New System.Speech.Recognition.SpeechRecognitionEngine
+    ' How long, in milliseconds, a run waits for each application that was asked to close.
+    Private Const CloseWait As Integer = 30000
     Private Sub Formm1_load(sender As Object, e As EventArgs) Handles Me.Load
 
         ' With Resume Next, a failing call is skipped and the next one still runs. For example, if
@@ -177,11 +179,11 @@ Public Class frmSuperScrubORD
                 For Each ei In ord
 
                     ' CloseMainWindow only asks the application to close, so it may show its own
-                    ' save prompt. WaitForExit has no timeout and runs on the UI thread, so this
-                    ' form stays frozen until the user answers that prompt and the process ends.
+                    ' save prompt. WaitForExit runs on the UI thread, so it gives up after CloseWait
+                    ' and the run goes on while the prompt is still open.
                     ei.CloseMainWindow()
 
-                    ei.WaitForExit()
+                    ei.WaitForExit(CloseWait)
 
 
                 Next
@@ -205,7 +207,7 @@ Public Class frmSuperScrubORD
                     proccess.CloseMainWindow()
 
 
-                    proccess.WaitForExit()
+                    proccess.WaitForExit(CloseWait)
                 Next
 
             Catch ex As Exception
@@ -254,7 +256,7 @@ Public Class frmSuperScrubORD
 
                     proccess.CloseMainWindow()
 
-                    proccess.WaitForExit()
+                    proccess.WaitForExit(CloseWait)
                 Next
 
 
@@ -717,8 +719,8 @@ Public Class frmSuperScrubORD
     ''' <summary>
     ''' This is the same sequence as CmdRunDoctor, with a different close order: OpenBridgeModeler,
     ''' OpenBridgeDesigner, OpenRoadsDesigner, then MicroStation. It also adds the permanent delete
-    ''' of the OpenRoadsDesigner folder. The applications are stopped before any file work so that
-    ''' their preference files are not in use when deleted.
+    ''' of the OpenRoadsDesigner folder. The applications are stopped, or waited for up to CloseWait,
+    ''' before any file work so that their preference files are not in use when deleted.
     ''' </summary>
     Private Sub CmdCleanAll_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdCleanAll.Click
 
@@ -811,12 +813,12 @@ Public Class frmSuperScrubORD
 
                 For Each proccess In proc1
                     ' CloseMainWindow only asks the application to close, so it may show its own
-                    ' save prompt. WaitForExit has no timeout and runs on the UI thread, so this
-                    ' form stays frozen until the user answers that prompt and the process ends.
+                    ' save prompt. WaitForExit runs on the UI thread, so it gives up after CloseWait
+                    ' and the run goes on while the prompt is still open.
                     proccess.CloseMainWindow()
 
 
-                    proccess.WaitForExit()
+                    proccess.WaitForExit(CloseWait)
                 Next
 
             Catch ex As Exception
@@ -862,7 +864,7 @@ Public Class frmSuperScrubORD
 
                     ei.CloseMainWindow()
 
-                    ei.WaitForExit()
+                    ei.WaitForExit(CloseWait)
 
 
                 Next
@@ -887,7 +889,7 @@ Public Class frmSuperScrubORD
 
                     proccess.CloseMainWindow()
 
-                    proccess.WaitForExit()
+                    proccess.WaitForExit(CloseWait)
                 Next
 
             Catch ex As Exception

@@ -72,6 +72,24 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub RunGoesOnWhenAProgramIgnoresTheCloseRequest()
+        Using s As New Scratch()
+            Dim program = s.StartStandIn("OpenRoadsDesigner", ignoresClose:=True)
+            Dim form As New frmSuperScrubORD()
+            form.Show()
+            form.CheckBox1.Checked = True
+
+            Dim run = Stopwatch.StartNew()
+            form.cmdCleanAll.PerformClick()
+
+            'The wait for the program gives up well before the stand-in's two minutes are out.
+            Assert.True(run.Elapsed.TotalSeconds < 60)
+            Assert.False(program.HasExited)
+            Assert.Equal({"Operation Complete"}, s.MessageBoxes)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RunWithThePersonalFilesStepRecyclesThemAndMovesTheExplorerSettings()
         Using s As New Scratch()
             Dim ord = s.Local & "/Bentley/OpenRoadsDesigner/10.0.0/"

@@ -50,12 +50,17 @@ Friend NotInheritable Class Scratch
     End Sub
 
     ''' <summary>Starts a copy of /bin/sleep, for two minutes, under the given process name and waits until it is seen.</summary>
-    Public Function StartStandIn(name As String) As Process
+    Public Function StartStandIn(name As String, Optional ignoresClose As Boolean = False) As Process
         IO.File.Copy("/bin/sleep", Bin & "/" & name)
         Run("chmod", "+x " & name)
         Dim started = Process.Start(Bin & "/" & name, "120")
         standIns.Add(started)
         Assert.True(WaitFor(Function() Process.GetProcessesByName(name).Any(Function(p) p.Id = started.Id)))
+        'Stopped, it holds the close request (SIGTERM under Mono) for 90 seconds, as a program at a prompt would.
+        If ignoresClose Then
+            Run("kill", "-STOP " & started.Id)
+            Process.Start("/bin/sh", "-c ""sleep 90; kill -CONT " & started.Id & """")
+        End If
         Return started
     End Function
 
