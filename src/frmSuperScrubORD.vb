@@ -703,8 +703,13 @@ Public Class frmSuperScrubORD
         ' removed above, the file no longer exists and the move is skipped.
         If IO.File.Exists(localappdata + "\Bentley\OpenRoadsDesigner\10.0.0\OpenRoads_Imperial.explorer-settings.xml") Then
 
-            My.Computer.FileSystem.MoveFile(localappdata + "\Bentley\OpenRoadsDesigner\10.0.0\OpenRoads_Imperial.explorer-settings.xml",
-                                  localappdata + "\Bentley\OpenRoadsDesigner\10.0.0\prefs\OpenRoads_Imperial.explorer-settings.xml", Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+            ' A cancelled overwrite prompt or a failed move is only logged, like the steps above.
+            Try
+                My.Computer.FileSystem.MoveFile(localappdata + "\Bentley\OpenRoadsDesigner\10.0.0\OpenRoads_Imperial.explorer-settings.xml",
+                                      localappdata + "\Bentley\OpenRoadsDesigner\10.0.0\prefs\OpenRoads_Imperial.explorer-settings.xml", Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+            Catch ex As Exception
+                Console.WriteLine(ex.ToString)
+            End Try
 
 
         End If
@@ -1336,8 +1341,13 @@ Public Class frmSuperScrubORD
 
         If IO.File.Exists(localappdata + "\Bentley\OpenRoadsDesigner\10.0.0\OpenRoads_Imperial.explorer-settings.xml") Then
 
-            My.Computer.FileSystem.MoveFile(localappdata + "\Bentley\OpenRoadsDesigner\10.0.0\OpenRoads_Imperial.explorer-settings.xml",
-                                  localappdata + "\Bentley\OpenRoadsDesigner\10.0.0\prefs\OpenRoads_Imperial.explorer-settings.xml", Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+            ' A cancelled overwrite prompt or a failed move is only logged, like the steps above.
+            Try
+                My.Computer.FileSystem.MoveFile(localappdata + "\Bentley\OpenRoadsDesigner\10.0.0\OpenRoads_Imperial.explorer-settings.xml",
+                                      localappdata + "\Bentley\OpenRoadsDesigner\10.0.0\prefs\OpenRoads_Imperial.explorer-settings.xml", Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+            Catch ex As Exception
+                Console.WriteLine(ex.ToString)
+            End Try
 
 
         End If
