@@ -1433,9 +1433,8 @@ Public Class frmSuperScrubORD
 
 
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
-        ' "hh" is the 12-hour clock and the format has no AM/PM marker, so both 3 AM and 3 PM show
-        ' 03.
-        Label7.Text = DateTime.Now.ToString("MM/dd/yyyy - hh:mm:ss")
+        ' "HH" is the 24-hour clock, so 3 AM shows 03 and 3 PM shows 15.
+        Label7.Text = DateTime.Now.ToString("MM/dd/yyyy - HH:mm:ss")
     End Sub
 
     Private Sub CmdOpen_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdOpen.Click
