@@ -145,6 +145,7 @@ Public Class frmSuperScrubORD
 
 
             End If
+            reader.Dispose()
 
 
         End If
@@ -154,6 +155,7 @@ Public Class frmSuperScrubORD
             Dim reader As New System.Speech.Synthesis.SpeechSynthesizer
             reader.SelectVoiceByHints(System.Speech.Synthesis.VoiceGender.Female)
             reader.Speak("Hello Sam, how can I help you today?")
+            reader.Dispose()
 
 
         End If
@@ -694,6 +696,7 @@ Public Class frmSuperScrubORD
             End If
 
             reader.Speak("Have a nice day Jordan")
+            reader.Dispose()
 
         Else
 
@@ -788,6 +791,7 @@ Public Class frmSuperScrubORD
 
 
             End If
+            reader.Dispose()
 
 
         End If
@@ -796,6 +800,7 @@ Public Class frmSuperScrubORD
             Dim reader As New System.Speech.Synthesis.SpeechSynthesizer
             reader.SelectVoiceByHints(System.Speech.Synthesis.VoiceGender.Female)
             reader.Speak("Hello Sam, how can I help you today?")
+            reader.Dispose()
         Else
 
         End If
@@ -1335,6 +1340,7 @@ Public Class frmSuperScrubORD
             Dim reader As New System.Speech.Synthesis.SpeechSynthesizer
             reader.SelectVoiceByHints(System.Speech.Synthesis.VoiceGender.Female)
             reader.Speak("Have a nice day Jordan")
+            reader.Dispose()
 
         End If
 
@@ -1367,6 +1373,7 @@ Public Class frmSuperScrubORD
             reader.SelectVoiceByHints(System.Speech.Synthesis.VoiceGender.Female)
 
             reader.Speak("Goodbye Jordan")
+            reader.Dispose()
 
         ElseIf Environment.UserName = "DEV0001" Then
 
@@ -1374,6 +1381,7 @@ Public Class frmSuperScrubORD
             reader.SelectVoiceByHints(System.Speech.Synthesis.VoiceGender.Female)
 
             reader.Speak("Goodbye Alex")
+            reader.Dispose()
         End If
 
         End
@@ -1452,6 +1460,7 @@ Public Class frmSuperScrubORD
         Dim speech As New System.Speech.Synthesis.SpeechSynthesizer
         speech.SelectVoiceByHints(System.Speech.Synthesis.VoiceGender.Female)
         speech.Speak("Muted")
+        speech.Dispose()
         ' After Dispose the engine cannot be reused. PictureBox3_Click therefore only tells the
         ' user to restart.
         Reg.Dispose()

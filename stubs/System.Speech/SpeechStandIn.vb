@@ -17,12 +17,17 @@ Namespace System.Speech.Synthesis
     End Enum
 
     Public Class SpeechSynthesizer
+        Implements IDisposable
+
         'Standard output has one voice, so the hint changes nothing.
         Public Sub SelectVoiceByHints(gender As VoiceGender)
         End Sub
 
         Public Sub Speak(textToSpeak As String)
             Console.WriteLine(textToSpeak)
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
         End Sub
     End Class
 End Namespace
