@@ -82,7 +82,7 @@ Public Class MainWindowTests
             Dim run = Stopwatch.StartNew()
             form.cmdCleanAll.PerformClick()
 
-            'The wait for the program gives up well before the stand-in's two minutes are out.
+            'The wait for the program gives up well before the stopped stand-in is let go, 90 seconds on.
             Assert.True(run.Elapsed.TotalSeconds < 60)
             Assert.False(program.HasExited)
             Assert.Equal({"Operation Complete"}, s.MessageBoxes)
