@@ -67,14 +67,12 @@ Public Class FrmListCommands
         ' The region is fixed at the size the form has when this runs, so a later resize is not
         ' clipped again.
         obj.Region = New Region(MyCorners)
-
-        Return
     End Sub
     ''' <summary>
     ''' Reads each product's Version value and writes it into the status panel, green when present
     ''' and red when absent.
     ''' </summary>
-    Private Function GetVersion()
+    Private Sub GetVersion()
         'Get Version Openroads
         Dim ord_ver As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Bentley\OpenRoadsDesigner\{D11A86DD-FF26-4139-9C79-C1ABB4C8B5BF}", "Version", Nothing)
         ' In Visual Basic, Nothing compares equal to "", so a missing key and an empty Version
@@ -123,7 +121,7 @@ Public Class FrmListCommands
         ' "PELTELIN Version = " in green.
         Label18.Text = "PELTELIN Version = " & PELTELIN_CONNECT
         Label18.ForeColor = Color.Green
-    End Function
+    End Sub
 
 #Region "Bottom Bar"
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
