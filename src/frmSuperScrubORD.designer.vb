@@ -29,7 +29,7 @@ Partial Class frmSuperScrubORD
         Me.CheckBox2 = New System.Windows.Forms.CheckBox()
         Me.CheckBox4 = New System.Windows.Forms.CheckBox()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
-        Me.cmdClear = New System.Windows.Forms.Button()
+        Me.cmdInvert = New System.Windows.Forms.Button()
         Me.ProgressBar1 = New System.Windows.Forms.ProgressBar()
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
         Me.CheckBox6 = New System.Windows.Forms.CheckBox()
@@ -158,25 +158,25 @@ Partial Class frmSuperScrubORD
         Me.PictureBox1.TabIndex = 8
         Me.PictureBox1.TabStop = False
         '
-        'cmdClear
+        'cmdInvert
         '
-        Me.cmdClear.BackColor = System.Drawing.Color.LightGray
-        Me.cmdClear.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.cmdClear.FlatAppearance.CheckedBackColor = System.Drawing.Color.WhiteSmoke
-        Me.cmdClear.FlatAppearance.MouseDownBackColor = System.Drawing.Color.WhiteSmoke
-        Me.cmdClear.FlatAppearance.MouseOverBackColor = System.Drawing.Color.WhiteSmoke
-        Me.cmdClear.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cmdClear.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.cmdClear.Location = New System.Drawing.Point(7, 101)
-        Me.cmdClear.Margin = New System.Windows.Forms.Padding(1)
-        Me.cmdClear.Name = "cmdClear"
-        Me.cmdClear.Size = New System.Drawing.Size(101, 25)
-        Me.cmdClear.TabIndex = 5
-        Me.cmdClear.TabStop = False
-        Me.cmdClear.Text = "Invert"
-        Me.ToolTip1.SetToolTip(Me.cmdClear, "Invert Selected Items" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10))
-        Me.cmdClear.UseCompatibleTextRendering = True
-        Me.cmdClear.UseVisualStyleBackColor = False
+        Me.cmdInvert.BackColor = System.Drawing.Color.LightGray
+        Me.cmdInvert.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.cmdInvert.FlatAppearance.CheckedBackColor = System.Drawing.Color.WhiteSmoke
+        Me.cmdInvert.FlatAppearance.MouseDownBackColor = System.Drawing.Color.WhiteSmoke
+        Me.cmdInvert.FlatAppearance.MouseOverBackColor = System.Drawing.Color.WhiteSmoke
+        Me.cmdInvert.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdInvert.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.cmdInvert.Location = New System.Drawing.Point(7, 101)
+        Me.cmdInvert.Margin = New System.Windows.Forms.Padding(1)
+        Me.cmdInvert.Name = "cmdInvert"
+        Me.cmdInvert.Size = New System.Drawing.Size(101, 25)
+        Me.cmdInvert.TabIndex = 5
+        Me.cmdInvert.TabStop = False
+        Me.cmdInvert.Text = "Invert"
+        Me.ToolTip1.SetToolTip(Me.cmdInvert, "Invert Selected Items" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10))
+        Me.cmdInvert.UseCompatibleTextRendering = True
+        Me.cmdInvert.UseVisualStyleBackColor = False
         '
         'ProgressBar1
         '
@@ -394,7 +394,7 @@ Partial Class frmSuperScrubORD
         '
         Me.Panel1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.Panel1.Controls.Add(Me.cmdSelectAll)
-        Me.Panel1.Controls.Add(Me.cmdClear)
+        Me.Panel1.Controls.Add(Me.cmdInvert)
         Me.Panel1.Controls.Add(Me.cmdSelectNone)
         Me.Panel1.Location = New System.Drawing.Point(8, 54)
         Me.Panel1.Margin = New System.Windows.Forms.Padding(4)
@@ -604,7 +604,7 @@ Partial Class frmSuperScrubORD
     Friend WithEvents CheckBox2 As CheckBox
     Friend WithEvents CheckBox4 As CheckBox
     Friend WithEvents PictureBox1 As PictureBox
-    Friend WithEvents cmdClear As Button
+    Friend WithEvents cmdInvert As Button
     Friend WithEvents ProgressBar1 As ProgressBar
     Friend WithEvents CheckBox1 As CheckBox
     Friend WithEvents CheckBox6 As CheckBox

@@ -12,7 +12,7 @@ Public Class frmSuperScrubORD
     Private WithEvents Reg As New System.Speech.Recognition.SpeechRecognitionEngine
     ' How long, in milliseconds, a run waits for each application that was asked to close.
     Private Const CloseWait As Integer = 30000
-    Private Sub Formm1_load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FrmSuperScrubORD_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         ' With Resume Next, a failing call is skipped and the next one still runs. For example, if
         ' GetSysVar throws, the clock timer is still enabled.
@@ -1387,7 +1387,7 @@ Public Class frmSuperScrubORD
         End
     End Sub
 
-    Private Sub CmdClear_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdClear.Click
+    Private Sub CmdInvert_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdInvert.Click
 
         ' Each box is flipped on its own, so a mixed selection becomes its complement. For
         ' example, 1 and 2 checked becomes 4, 6 and 7 checked.
@@ -1404,7 +1404,7 @@ Public Class frmSuperScrubORD
 
     End Sub
 
-    Private Sub Form1_helpRequuested(sender As Object, hlpevent As HelpEventArgs) Handles Me.HelpRequested
+    Private Sub FrmSuperScrubORD_HelpRequested(sender As Object, hlpevent As HelpEventArgs) Handles Me.HelpRequested
 
         Dim org As String = Environment.GetEnvironmentVariable("PELTELIN_ORGANIZATION")
         Dim webAddress As String = "file:///" + org + "PELTELIN/Apps/WorkspaceDoctor/WorkspaceDoctor.htm"

@@ -34,7 +34,7 @@ Public Class MainWindowTests
             Assert.All(boxes, Sub(box) Assert.False(box.Checked))
             form.CheckBox1.Checked = True
             form.CheckBox2.Checked = True
-            form.cmdClear.PerformClick()
+            form.cmdInvert.PerformClick()
             Assert.Equal({False, True, False, True, True}, boxes.Select(Function(box) box.Checked))
         End Using
     End Sub
