@@ -9,7 +9,7 @@ Public Class frmSuperScrubORD
     ''' This engine is created with the form. Disposing it in PictureBox2_Click cannot be undone
     ''' during this run.
     ''' </summary>
-    Private WithEvents Reg As New System.Speech.Recognition.SpeechRecognitionEngine
+    Private WithEvents Recognizer As New System.Speech.Recognition.SpeechRecognitionEngine
     ' How long, in milliseconds, a run waits for each application that was asked to close.
     Private Const CloseWait As Integer = 30000
     Private Sub FrmSuperScrubORD_Load(sender As Object, e As EventArgs) Handles Me.Load
@@ -88,25 +88,25 @@ Public Class frmSuperScrubORD
         'This Code Kills the long-running processes and cleans up the Workspace
 
 
-        Dim ord() As Process = Process.GetProcessesByName("OpenRoadsDesigner")
-        Dim ei As Process
+        Dim ordProcesses() As Process = Process.GetProcessesByName("OpenRoadsDesigner")
+        Dim ordProcess As Process
         Dim appdata As String
         Dim localappdata As String
 
-        Dim proccess As Process
-        Dim proc() As Process
-        Dim process1 As Process()
-        Dim proc1 As Process()
-        Dim excel1 As Process()
-        Dim excel As Process
+        Dim closedProcess As Process
+        Dim msProcesses() As Process
+        Dim obdProcesses As Process()
+        Dim obmProcesses As Process()
+        Dim excelProcesses As Process()
+        Dim killedProcess As Process
 
-        proc1 = Process.GetProcessesByName("OpenBridgeModeler")
+        obmProcesses = Process.GetProcessesByName("OpenBridgeModeler")
 
-        process1 = Process.GetProcessesByName("OpenBridgeDesigner")
+        obdProcesses = Process.GetProcessesByName("OpenBridgeDesigner")
 
-        proc = Process.GetProcessesByName("Microstation")
+        msProcesses = Process.GetProcessesByName("Microstation")
 
-        excel1 = Process.GetProcessesByName("Excel")
+        excelProcesses = Process.GetProcessesByName("Excel")
 
         localappdata = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
 
@@ -132,12 +132,12 @@ Public Class frmSuperScrubORD
 
             ' Day and Month are not zero-padded, so 5 March gives "5/3". The compared string must
             ' use the same form.
-            Dim EndTime = Today.Day & "/" & Today.Month
+            Dim dayMonth = Today.Day & "/" & Today.Month
             Dim reader As New System.Speech.Synthesis.SpeechSynthesizer
             reader.SelectVoiceByHints(System.Speech.Synthesis.VoiceGender.Female)
             ' Speak is synchronous, so the cleanup below starts only after the phrase ends.
             reader.Speak("Hello Alex, how is your day going?")
-            If EndTime = "29/6" Then
+            If dayMonth = "29/6" Then
 
                 reader.Speak("Happy Birthday from Pat")
 
@@ -178,14 +178,14 @@ Public Class frmSuperScrubORD
 
             Try
 
-                For Each ei In ord
+                For Each ordProcess In ordProcesses
 
                     ' CloseMainWindow only asks the application to close, so it may show its own
                     ' save prompt. WaitForExit runs on the UI thread, so it gives up after CloseWait
                     ' and the run goes on while the prompt is still open.
-                    ei.CloseMainWindow()
+                    ordProcess.CloseMainWindow()
 
-                    ei.WaitForExit(CloseWait)
+                    ordProcess.WaitForExit(CloseWait)
 
 
                 Next
@@ -205,11 +205,11 @@ Public Class frmSuperScrubORD
             'Close OBM
             Try
 
-                For Each proccess In proc1
-                    proccess.CloseMainWindow()
+                For Each closedProcess In obmProcesses
+                    closedProcess.CloseMainWindow()
 
 
-                    proccess.WaitForExit(CloseWait)
+                    closedProcess.WaitForExit(CloseWait)
                 Next
 
             Catch ex As Exception
@@ -228,14 +228,14 @@ Public Class frmSuperScrubORD
 
             Try
 
-                For Each excel In process1
+                For Each killedProcess In obdProcesses
 
 
                     ' Kill ends the process without a save prompt. The wait makes sure the process
                     ' is gone before the files below are touched.
-                    excel.Kill()
+                    killedProcess.Kill()
 
-                    excel.WaitForExit()
+                    killedProcess.WaitForExit()
                 Next
 
             Catch ex As Exception
@@ -253,12 +253,12 @@ Public Class frmSuperScrubORD
 
             Try
 
-                For Each proccess In proc
+                For Each closedProcess In msProcesses
 
 
-                    proccess.CloseMainWindow()
+                    closedProcess.CloseMainWindow()
 
-                    proccess.WaitForExit(CloseWait)
+                    closedProcess.WaitForExit(CloseWait)
                 Next
 
 
@@ -282,14 +282,14 @@ Public Class frmSuperScrubORD
         If CheckBox7.CheckState = CheckState.Checked Then
             Try
 
-                For Each excel In excel1
+                For Each killedProcess In excelProcesses
 
 
                     ' Kill discards unsaved workbooks, which is what the CheckBox7 tooltip warns
                     ' about.
-                    excel.Kill()
+                    killedProcess.Kill()
 
-                    excel.WaitForExit()
+                    killedProcess.WaitForExit()
                 Next
 
             Catch ex As Exception
@@ -320,9 +320,9 @@ Public Class frmSuperScrubORD
 
             ' Each file gets its own Try, so a missing or locked file does not stop the others. A
             ' missing file throws, and the exception is only written to the console.
-            Dim personalUCF_OBD As String = localappdata + "\Bentley\OpenRoadsDesigner\10.0.0\prefs\Personal.ucf"
-            Dim personalUCF_IOBD As String = localappdata + "\Bentley\OpenBridgeModeler\10.0\prefs\Personal.ucf"
-            Dim personalUCF_VV8 As String = localappdata + "\Bentley\Microstation\10.0\prefs\Personal.ucf"
+            Dim personalUCF_ORD As String = localappdata + "\Bentley\OpenRoadsDesigner\10.0.0\prefs\Personal.ucf"
+            Dim personalUCF_OBM As String = localappdata + "\Bentley\OpenBridgeModeler\10.0\prefs\Personal.ucf"
+            Dim personalUCF_MS As String = localappdata + "\Bentley\Microstation\10.0\prefs\Personal.ucf"
 
 
             Try
@@ -330,7 +330,7 @@ Public Class frmSuperScrubORD
                 ' OnlyErrorDialogs suppresses the progress UI but still lets the shell report
                 ' errors. A cancel in such a dialog becomes an exception through ThrowException
                 ' and is caught below.
-                My.Computer.FileSystem.DeleteFile(personalUCF_OBD, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+                My.Computer.FileSystem.DeleteFile(personalUCF_ORD, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
 
 
             Catch ex As Exception
@@ -344,7 +344,7 @@ Public Class frmSuperScrubORD
 
             Try
 
-                My.Computer.FileSystem.DeleteFile(personalUCF_IOBD, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+                My.Computer.FileSystem.DeleteFile(personalUCF_OBM, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
 
 
             Catch ex As Exception
@@ -357,7 +357,7 @@ Public Class frmSuperScrubORD
             End Try
 
             Try
-                My.Computer.FileSystem.DeleteFile(personalUCF_VV8, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+                My.Computer.FileSystem.DeleteFile(personalUCF_MS, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
 
 
             Catch ex As Exception
@@ -369,26 +369,13 @@ Public Class frmSuperScrubORD
 
             End Try
 
-            Dim personalUPF_OBD As String = localappdata + "\Bentley\OpenRoadsDesigner\10.0.0\prefs\Personal.upf"
-            Dim personalUPF_IOBD As String = localappdata + "\Bentley\OpenBridgeModeler\10.0\prefs\OpenRoads_Imperial.upf"
-            Dim personalUPF_VV8 As String = localappdata + "\Bentley\Microstation\10.0\prefs\OpenRoads_Imperial.upf"
+            Dim personalUPF_ORD As String = localappdata + "\Bentley\OpenRoadsDesigner\10.0.0\prefs\Personal.upf"
+            Dim imperialUPF_OBM As String = localappdata + "\Bentley\OpenBridgeModeler\10.0\prefs\OpenRoads_Imperial.upf"
+            Dim imperialUPF_MS As String = localappdata + "\Bentley\Microstation\10.0\prefs\OpenRoads_Imperial.upf"
 
             Try
 
-                My.Computer.FileSystem.DeleteFile(personalUPF_OBD, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
-
-
-            Catch ex As Exception
-                Console.WriteLine(ex.ToString)
-
-            Finally
-                ProgressBar1.PerformStep()
-
-
-            End Try
-
-            Try
-                My.Computer.FileSystem.DeleteFile(personalUPF_IOBD, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+                My.Computer.FileSystem.DeleteFile(personalUPF_ORD, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
 
 
             Catch ex As Exception
@@ -401,7 +388,20 @@ Public Class frmSuperScrubORD
             End Try
 
             Try
-                My.Computer.FileSystem.DeleteFile(personalUPF_VV8, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+                My.Computer.FileSystem.DeleteFile(imperialUPF_OBM, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+
+
+            Catch ex As Exception
+                Console.WriteLine(ex.ToString)
+
+            Finally
+                ProgressBar1.PerformStep()
+
+
+            End Try
+
+            Try
+                My.Computer.FileSystem.DeleteFile(imperialUPF_MS, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
 
 
             Catch ex As Exception
@@ -682,11 +682,11 @@ Public Class frmSuperScrubORD
 
         If Environment.UserName = "DEV0002" Then
 
-            Dim EndTime = Today.Day & "/" & Today.Month
+            Dim dayMonth = Today.Day & "/" & Today.Month
             Dim reader As New System.Speech.Synthesis.SpeechSynthesizer
             reader.SelectVoiceByHints(System.Speech.Synthesis.VoiceGender.Female)
 
-            If EndTime = "2/1" Then
+            If dayMonth = "2/1" Then
 
                 reader.Speak("Happy Birthday from Pat")
 
@@ -735,25 +735,25 @@ Public Class frmSuperScrubORD
         'This Code Kills the long-running processes and cleans up the Workspace
 
 
-        Dim ord() As Process = Process.GetProcessesByName("OpenRoadsDesigner")
-        Dim ei As Process
+        Dim ordProcesses() As Process = Process.GetProcessesByName("OpenRoadsDesigner")
+        Dim ordProcess As Process
         Dim appdata As String
         Dim localappdata As String
 
-        Dim proccess As Process
-        Dim proc() As Process
-        Dim process1 As Process()
-        Dim proc1 As Process()
-        Dim excel1 As Process()
-        Dim excel As Process
+        Dim closedProcess As Process
+        Dim msProcesses() As Process
+        Dim obdProcesses As Process()
+        Dim obmProcesses As Process()
+        Dim excelProcesses As Process()
+        Dim killedProcess As Process
 
-        proc1 = Process.GetProcessesByName("OpenBridgeModeler")
+        obmProcesses = Process.GetProcessesByName("OpenBridgeModeler")
 
-        process1 = Process.GetProcessesByName("OpenBridgeDesigner")
+        obdProcesses = Process.GetProcessesByName("OpenBridgeDesigner")
 
-        proc = Process.GetProcessesByName("microstation")
+        msProcesses = Process.GetProcessesByName("microstation")
 
-        excel1 = Process.GetProcessesByName("Excel")
+        excelProcesses = Process.GetProcessesByName("Excel")
 
         localappdata = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
 
@@ -779,13 +779,13 @@ Public Class frmSuperScrubORD
 
             ' Day and Month are not zero-padded, so 5 March gives "5/3". The compared string must
             ' use the same form.
-            Dim EndTime = Today.Day & "/" & Today.Month
+            Dim dayMonth = Today.Day & "/" & Today.Month
 
             Dim reader As New System.Speech.Synthesis.SpeechSynthesizer
             reader.SelectVoiceByHints(System.Speech.Synthesis.VoiceGender.Female)
             reader.Speak("Hello Alex, how is your day going?")
 
-            If EndTime = "29/6" Then
+            If dayMonth = "29/6" Then
 
                 reader.Speak("Happy Birthday from Pat")
 
@@ -821,14 +821,14 @@ Public Class frmSuperScrubORD
 
             Try
 
-                For Each proccess In proc1
+                For Each closedProcess In obmProcesses
                     ' CloseMainWindow only asks the application to close, so it may show its own
                     ' save prompt. WaitForExit runs on the UI thread, so it gives up after CloseWait
                     ' and the run goes on while the prompt is still open.
-                    proccess.CloseMainWindow()
+                    closedProcess.CloseMainWindow()
 
 
-                    proccess.WaitForExit(CloseWait)
+                    closedProcess.WaitForExit(CloseWait)
                 Next
 
             Catch ex As Exception
@@ -845,14 +845,14 @@ Public Class frmSuperScrubORD
 
             Try
 
-                For Each excel In process1
+                For Each killedProcess In obdProcesses
 
 
                     ' Kill ends the process without a save prompt. The wait makes sure the process
                     ' is gone before the files below are touched.
-                    excel.Kill()
+                    killedProcess.Kill()
 
-                    excel.WaitForExit()
+                    killedProcess.WaitForExit()
                 Next
 
             Catch ex As Exception
@@ -870,11 +870,11 @@ Public Class frmSuperScrubORD
 
             Try
 
-                For Each ei In ord
+                For Each ordProcess In ordProcesses
 
-                    ei.CloseMainWindow()
+                    ordProcess.CloseMainWindow()
 
-                    ei.WaitForExit(CloseWait)
+                    ordProcess.WaitForExit(CloseWait)
 
 
                 Next
@@ -894,12 +894,12 @@ Public Class frmSuperScrubORD
 
             Try
 
-                For Each proccess In proc
+                For Each closedProcess In msProcesses
 
 
-                    proccess.CloseMainWindow()
+                    closedProcess.CloseMainWindow()
 
-                    proccess.WaitForExit(CloseWait)
+                    closedProcess.WaitForExit(CloseWait)
                 Next
 
             Catch ex As Exception
@@ -919,14 +919,14 @@ Public Class frmSuperScrubORD
         If CheckBox7.CheckState = CheckState.Checked Then
             Try
 
-                For Each excel In excel1
+                For Each killedProcess In excelProcesses
 
 
                     ' Kill discards unsaved workbooks, which is what the CheckBox7 tooltip warns
                     ' about.
-                    excel.Kill()
+                    killedProcess.Kill()
 
-                    excel.WaitForExit()
+                    killedProcess.WaitForExit()
                 Next
 
             Catch ex As Exception
@@ -953,14 +953,14 @@ Public Class frmSuperScrubORD
 
             ' Each file gets its own Try, so a missing or locked file does not stop the others. A
             ' missing file throws, and the exception is only written to the console.
-            Dim personalUCF_OBD As String = localappdata + "\Bentley\OpenRoadsDesigner\10.0.0\prefs\Personal.ucf"
-            Dim personalUCF_IOBD As String = localappdata + "\Bentley\OpenBridgeModeler\10.0\prefs\Personal.ucf"
-            Dim personalUCF_VV8 As String = localappdata + "\Bentley\Microstation\10.0\prefs\Personal.ucf"
+            Dim personalUCF_ORD As String = localappdata + "\Bentley\OpenRoadsDesigner\10.0.0\prefs\Personal.ucf"
+            Dim personalUCF_OBM As String = localappdata + "\Bentley\OpenBridgeModeler\10.0\prefs\Personal.ucf"
+            Dim personalUCF_MS As String = localappdata + "\Bentley\Microstation\10.0\prefs\Personal.ucf"
 
 
             Try
 
-                My.Computer.FileSystem.DeleteFile(personalUCF_OBD, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+                My.Computer.FileSystem.DeleteFile(personalUCF_ORD, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
 
 
             Catch ex As Exception
@@ -974,7 +974,7 @@ Public Class frmSuperScrubORD
 
             Try
 
-                My.Computer.FileSystem.DeleteFile(personalUCF_IOBD, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+                My.Computer.FileSystem.DeleteFile(personalUCF_OBM, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
 
 
             Catch ex As Exception
@@ -987,7 +987,7 @@ Public Class frmSuperScrubORD
             End Try
 
             Try
-                My.Computer.FileSystem.DeleteFile(personalUCF_VV8, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+                My.Computer.FileSystem.DeleteFile(personalUCF_MS, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
 
 
             Catch ex As Exception
@@ -999,26 +999,13 @@ Public Class frmSuperScrubORD
 
             End Try
 
-            Dim personalUPF_OBD As String = localappdata + "\Bentley\OpenRoadsDesigner\10.0.0\prefs\Personal.upf"
-            Dim personalUPF_IOBD As String = localappdata + "\Bentley\OpenBridgeModeler\10.0\prefs\OpenRoads_Imperial.upf"
-            Dim personalUPF_VV8 As String = localappdata + "\Bentley\Microstation\10.0\prefs\OpenRoads_Imperial.upf"
+            Dim personalUPF_ORD As String = localappdata + "\Bentley\OpenRoadsDesigner\10.0.0\prefs\Personal.upf"
+            Dim imperialUPF_OBM As String = localappdata + "\Bentley\OpenBridgeModeler\10.0\prefs\OpenRoads_Imperial.upf"
+            Dim imperialUPF_MS As String = localappdata + "\Bentley\Microstation\10.0\prefs\OpenRoads_Imperial.upf"
 
             Try
 
-                My.Computer.FileSystem.DeleteFile(personalUPF_OBD, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
-
-
-            Catch ex As Exception
-                Console.WriteLine(ex.ToString)
-
-            Finally
-                ProgressBar1.PerformStep()
-
-
-            End Try
-
-            Try
-                My.Computer.FileSystem.DeleteFile(personalUPF_IOBD, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+                My.Computer.FileSystem.DeleteFile(personalUPF_ORD, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
 
 
             Catch ex As Exception
@@ -1031,7 +1018,20 @@ Public Class frmSuperScrubORD
             End Try
 
             Try
-                My.Computer.FileSystem.DeleteFile(personalUPF_VV8, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+                My.Computer.FileSystem.DeleteFile(imperialUPF_OBM, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+
+
+            Catch ex As Exception
+                Console.WriteLine(ex.ToString)
+
+            Finally
+                ProgressBar1.PerformStep()
+
+
+            End Try
+
+            Try
+                My.Computer.FileSystem.DeleteFile(imperialUPF_MS, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
 
 
             Catch ex As Exception
@@ -1463,13 +1463,14 @@ Public Class frmSuperScrubORD
         speech.Dispose()
         ' After Dispose the engine cannot be reused. PictureBox3_Click therefore only tells the
         ' user to restart.
-        Reg.Dispose()
+        Recognizer.Dispose()
 
     End Sub
 
     Private Sub PictureBox3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PictureBox3.Click
 
-        ' Nothing here re-creates Reg, so this click only explains how to get voice commands back.
+        ' Nothing here re-creates Recognizer, so this click only explains how to get voice
+        ' commands back.
         MsgBox("Voice commands will be restored when Workspace Doctor is restarted", MsgBoxStyle.MsgBoxHelp)
     End Sub
 
@@ -1484,9 +1485,9 @@ Public Class frmSuperScrubORD
     End Sub
     Private Sub CmdOpenWS_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdOpenWS.Click
 
-        Dim org As String = Environment.GetEnvironmentVariable("PELTELIN_WORKSETS")
+        Dim ws As String = Environment.GetEnvironmentVariable("PELTELIN_WORKSETS")
 
-        Process.Start("Explorer.exe", org)
+        Process.Start("Explorer.exe", ws)
 
     End Sub
 End Class
