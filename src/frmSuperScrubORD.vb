@@ -20,8 +20,8 @@ Public Class frmSuperScrubORD
 
         RoundCorners(Me)
         GetSysVar()
-        ' GetTimer1 returns Timer1. Its Interval of 1000 ms refreshes Label7 once per second.
-        GetTimer1.Enabled = True
+        ' Timer1's Interval of 1000 ms refreshes Label7 once per second.
+        Timer1.Enabled = True
 
     End Sub
     ''' <summary>
@@ -72,11 +72,6 @@ Public Class frmSuperScrubORD
 
 
     End Sub
-    Private Function GetTimer1() As Timer
-
-        Return Me.Timer1
-    End Function
-
     ''' <summary>
     ''' This runs the checked steps in panel order: close the applications, close Excel, recycle the
     ''' preference files, delete the temp and cache folders, recycle the local settings folders, and
@@ -167,9 +162,9 @@ Public Class frmSuperScrubORD
         If CheckBox1.CheckState = CheckState.Checked Then
 
 
-            ' A Style of 0 is Regular. Bolding the label marks which steps ran, and the check
-            ' avoids building a new font when the label is already bold.
-            If CheckBox1.Font.Style = 0 Then
+            ' Bolding the label marks which steps ran, and the check avoids building a new font when
+            ' the label is already bold.
+            If CheckBox1.Font.Style = FontStyle.Regular Then
                 CheckBox1.Font = New Font(FontFamily.GenericSansSerif, 8, FontStyle.Bold)
             End If
 
@@ -313,7 +308,7 @@ Public Class frmSuperScrubORD
         If CheckBox2.CheckState = CheckState.Checked Then
 
 
-            If CheckBox2.Font.Style = 0 Then
+            If CheckBox2.Font.Style = FontStyle.Regular Then
                 CheckBox2.Font = New Font(FontFamily.GenericSansSerif, 8, FontStyle.Bold)
             End If
 
@@ -420,7 +415,7 @@ Public Class frmSuperScrubORD
         'Clean Temp Files from the Appdata\local\TEMP\.        
         If CheckBox4.CheckState = CheckState.Checked Then
 
-            If CheckBox4.Font.Style = 0 Then
+            If CheckBox4.Font.Style = FontStyle.Regular Then
                 CheckBox4.Font = New Font(FontFamily.GenericSansSerif, 8, FontStyle.Bold)
             End If
 
@@ -535,7 +530,7 @@ Public Class frmSuperScrubORD
 
         If CheckBox6.CheckState = CheckState.Checked Then
 
-            If CheckBox6.Font.Style = 0 Then
+            If CheckBox6.Font.Style = FontStyle.Regular Then
                 CheckBox6.Font = New Font(FontFamily.GenericSansSerif, 8, FontStyle.Bold)
             End If
 
@@ -811,9 +806,9 @@ Public Class frmSuperScrubORD
         If CheckBox1.CheckState = CheckState.Checked Then
 
 
-            ' A Style of 0 is Regular. Bolding the label marks which steps ran, and the check
-            ' avoids building a new font when the label is already bold.
-            If CheckBox1.Font.Style = 0 Then
+            ' Bolding the label marks which steps ran, and the check avoids building a new font when
+            ' the label is already bold.
+            If CheckBox1.Font.Style = FontStyle.Regular Then
                 CheckBox1.Font = New Font(FontFamily.GenericSansSerif, 8, FontStyle.Bold)
             End If
 
@@ -947,7 +942,7 @@ Public Class frmSuperScrubORD
         If CheckBox2.CheckState = CheckState.Checked Then
 
 
-            If CheckBox2.Font.Style = 0 Then
+            If CheckBox2.Font.Style = FontStyle.Regular Then
                 CheckBox2.Font = New Font(FontFamily.GenericSansSerif, 8, FontStyle.Bold)
             End If
 
@@ -1052,7 +1047,7 @@ Public Class frmSuperScrubORD
         '------------------------------------------------- 
         If CheckBox4.CheckState = CheckState.Checked Then
 
-            If CheckBox4.Font.Style = 0 Then
+            If CheckBox4.Font.Style = FontStyle.Regular Then
                 CheckBox4.Font = New Font(FontFamily.GenericSansSerif, 8, FontStyle.Bold)
             End If
 
@@ -1154,7 +1149,7 @@ Public Class frmSuperScrubORD
         '--------------------------------------------------
         If CheckBox6.CheckState = CheckState.Checked Then
 
-            If CheckBox6.Font.Style = 0 Then
+            If CheckBox6.Font.Style = FontStyle.Regular Then
                 CheckBox6.Font = New Font(FontFamily.GenericSansSerif, 8, FontStyle.Bold)
             End If
 
@@ -1391,15 +1386,15 @@ Public Class frmSuperScrubORD
 
         ' Each box is flipped on its own, so a mixed selection becomes its complement. For
         ' example, 1 and 2 checked becomes 4, 6 and 7 checked.
-        CheckBox1.Checked = If(CheckBox1.Checked = True, False, True)
+        CheckBox1.Checked = Not CheckBox1.Checked
 
-        CheckBox2.Checked = If(CheckBox2.Checked = True, False, True)
+        CheckBox2.Checked = Not CheckBox2.Checked
 
-        CheckBox4.Checked = If(CheckBox4.Checked = True, False, True)
+        CheckBox4.Checked = Not CheckBox4.Checked
 
-        CheckBox6.Checked = If(CheckBox6.Checked = True, False, True)
+        CheckBox6.Checked = Not CheckBox6.Checked
 
-        CheckBox7.Checked = If(CheckBox7.Checked = True, False, True)
+        CheckBox7.Checked = Not CheckBox7.Checked
 
 
     End Sub
